@@ -40,9 +40,7 @@ Public Class Form1
     End Sub
 
     Private Sub ListBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBox1.SelectedIndexChanged
-        Dim sKnopje As String
-        sKnopje = ListBox1.SelectedItem.ToString()
-        AxWindowsMediaPlayer1.uiMode = sKnopje
+        AxWindowsMediaPlayer1.uiMode = ListBox1.SelectedItem.ToString()
 
     End Sub
 End Class
