@@ -6,7 +6,7 @@ Public Class Form1
             Exit Sub
         End If
         'Openen van een bestand
-        AxWindowsMediaPlayer1.URL = OpenFileDialog1.FileName()
+        AxWindowsMediaPlayer1.URL = OpenFileDialog1.FileName
         'Filename moet van het openfiledialog komen
         If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsStopped Then
             MessageBox.Show("Afspelen gestopt")
